@@ -486,9 +486,8 @@ err:
     End Sub
     '发送缓冲区
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
-        ' Registry value names are case-insensitive, so "Text1" written here is the same value
-        ' Form1_Load reads as "text1". The same applies to Text_Fx and the other keys.
-        subkey.SetValue("Text1", TextBox1.Text)
+        ' Saved under the same name that Form1_Load reads ("text1"), so the input comes back.
+        subkey.SetValue("text1", TextBox1.Text)
         If CheckBox_HEX_Fx1.Checked Then
             ' Whenever the HEX box is checked, every edit of TextBox1 overwrites TextBox_Fx1,
             ' including text typed there by hand.
@@ -498,7 +497,7 @@ err:
     End Sub
 
     Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox2.TextChanged
-        subkey.SetValue("Text2", TextBox2.Text)
+        subkey.SetValue("text2", TextBox2.Text)
         If CheckBox_HEX_Fx2.Checked Then
             TextBox_Fx2.Text = CRC(TextBox2.Text)
         Else
@@ -506,7 +505,7 @@ err:
     End Sub
 
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
-        subkey.SetValue("Text3", TextBox3.Text)
+        subkey.SetValue("text3", TextBox3.Text)
         If CheckBox_HEX_Fx3.Checked Then
             TextBox_Fx3.Text = CRC(TextBox3.Text)
         Else
@@ -514,7 +513,7 @@ err:
     End Sub
 
     Private Sub TextBox4_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged
-        subkey.SetValue("Text4", TextBox4.Text)
+        subkey.SetValue("text4", TextBox4.Text)
         If CheckBox_HEX_Fx4.Checked Then
             TextBox_Fx4.Text = CRC(TextBox4.Text)
         Else
@@ -522,19 +521,19 @@ err:
     End Sub
     '发送未定时附加的文本
     Private Sub TextBox_Fx1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Fx1.TextChanged
-        subkey.SetValue("Text_Fx1", TextBox_Fx1.Text)
+        subkey.SetValue("text_Fx1", TextBox_Fx1.Text)
     End Sub
 
     Private Sub TextBox_Fx2_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Fx2.TextChanged
-        subkey.SetValue("Text_Fx2", TextBox_Fx2.Text)
+        subkey.SetValue("text_Fx2", TextBox_Fx2.Text)
     End Sub
 
     Private Sub TextBox_Fx3_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Fx3.TextChanged
-        subkey.SetValue("Text_Fx3", TextBox_Fx3.Text)
+        subkey.SetValue("text_Fx3", TextBox_Fx3.Text)
     End Sub
 
     Private Sub TextBox_Fx4_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Fx4.TextChanged
-        subkey.SetValue("Text_Fx4", TextBox_Fx4.Text)
+        subkey.SetValue("text_Fx4", TextBox_Fx4.Text)
     End Sub
     '-----发送时间间隔（延时）
     Private Sub TextBox_Delay1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Delay1.TextChanged
