@@ -1,8 +1,10 @@
 #!/bin/bash
-# Starts the program off Windows: builds it, then runs it under Mono. Needs a display
+# Starts the program off Windows: builds it, makes the stand-in serial devices (serial.sh) when
+# they are not there yet, then runs it under Mono with the pty shim preloaded. Needs a display
 # (xvfb-run -a stubs/start.sh on a machine without one).
 set -e
 cd "$(dirname "$0")/.."
 dotnet build src -v q -nologo
+stubs/serial.sh
 export MONO_IOMAP=all
-exec mono src/bin/Debug/net48/君控串口助手.exe
+LD_PRELOAD=$PWD/src/bin/Debug/net48/libptyshim.so exec mono src/bin/Debug/net48/君控串口助手.exe

@@ -1,5 +1,7 @@
+Imports System.IO.Ports
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
+Imports System.Threading
 Imports System.Windows.Forms
 Imports Microsoft.Win32
 Imports Xunit
@@ -9,23 +11,29 @@ Imports Xunit
 ''' <summary>
 ''' One run of the program as a person has it: Form1's My.Forms default instance, the one
 ''' My.Application shows and UPDATA returns to, in its own message loop. The steps of a test run
-''' inside that loop once Form1_Load is done. The tests run in a HOME of their own (README), so
-''' the registry and the desktop are theirs. Message boxes are answered with OK and kept.
+''' inside that loop once Form1_Load is done. The tests run in a HOME of their own (README), so the
+''' registry and the desktop are theirs. Message boxes are answered with OK and kept; an exception
+''' that the program lets out fails the test.
 ''' </summary>
 Public NotInheritable Class Run
     Public ReadOnly Main As Form1 = Global.君控串口助手.My.MyProject.Forms.Form1
     Public ReadOnly Messages As New List(Of String)
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private WithEvents Answerer As New Windows.Forms.Timer With {.Interval = 50}
     Private ReadOnly Steps As Action(Of Run)
     Private Failure As ExceptionDispatchInfo
+    Private Done As Boolean
 
     Public Shared Sub Program(steps As Action(Of Run), Optional firstRun As Boolean = False)
         If firstRun Then Registry.CurrentUser.DeleteSubKeyTree("software\JK_COM", False)
         Dim run As New Run(steps)
+        Dim escaped As ThreadExceptionEventHandler = Sub(sender, e) run.Failure = ExceptionDispatchInfo.Capture(e.Exception)
+        AddHandler Application.ThreadException, escaped
         run.Answerer.Start()
         Application.Run(run.Main)
         run.Answerer.Dispose()
+        RemoveHandler Application.ThreadException, escaped
         If run.Failure IsNot Nothing Then run.Failure.Throw()
+        Assert.True(run.Done, "the program ended before the steps ran")
     End Sub
 
     Private Sub New(steps As Action(Of Run))
@@ -36,6 +44,7 @@ Public NotInheritable Class Run
     Private Sub DoSteps()
         Try
             Steps(Me)
+            Done = True
         Catch ex As Exception
             Failure = ExceptionDispatchInfo.Capture(ex)
         End Try
@@ -50,12 +59,32 @@ Public NotInheritable Class Run
         End Get
     End Property
 
+    ''' <summary>The device end of channel n's stand-in cable (stubs/serial.sh), opened, with
+    ''' nothing left waiting at either end.</summary>
+    Public Shared Function Device(n As Integer) As SerialPort
+        Dim port As New SerialPort("/dev/jk-device" & n)
+        port.Open()
+        port.DiscardInBuffer()
+        Using programEnd As New SerialPort("/dev/ttyUSB" & (n - 1))
+            programEnd.Open()
+            programEnd.DiscardInBuffer()
+        End Using
+        Return port
+    End Function
+
+    ''' <summary>What the program has sent to a device end so far, as hex such as "01-03".</summary>
+    Public Shared Function Received(device As SerialPort) As String
+        Dim bytes(device.BytesToRead - 1) As Byte
+        If bytes.Length > 0 Then device.Read(bytes, 0, bytes.Length)
+        Return BitConverter.ToString(bytes)
+    End Function
+
     ''' <summary>Lets the program handle what waits for it for this many milliseconds.</summary>
     Public Sub Wait(milliseconds As Integer)
         Dim until = Date.Now.AddMilliseconds(milliseconds)
         Do While Date.Now < until
             Application.DoEvents()
-            Threading.Thread.Sleep(5)
+            Thread.Sleep(5)
         Loop
     End Sub
 
