@@ -24,7 +24,7 @@ Public Class UPDATA
         Me.Show()
         '读取当前版本号
         key = Registry.CurrentUser
-        subkey = key.CreateSubKey("software\FENVOLIO")
+        subkey = key.CreateSubKey("software\JK_COM")
         NowVer = subkey.GetValue("NowVer")
         '查找桌面路径
         DesktopPath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
