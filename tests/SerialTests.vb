@@ -217,16 +217,21 @@ Public Class SerialTests
         End Using
     End Sub
 
+    ' Channel 1 on its pty end, sending "01" every 50 ms on its own thread.
+    Private Shared Sub StartTimedSend(run As Run)
+        run.Main.ComboBox_Port1.SelectedItem = "/dev/ttyUSB0"
+        run.Type(run.Main.TextBox1, "01")
+        run.Type(run.Main.TextBox_Delay1, "50")
+        run.Main.Button_Send1.PerformClick()
+        run.Wait(200)
+    End Sub
+
     <Fact>
     Public Sub J12_UnregisterDeletesTheKeyStopsSendingAndCloses_NextStartIsAFirstRun()
         Using device = Run.Device(1)
             Run.Program(
                 Sub(run)
-                    run.Main.ComboBox_Port1.SelectedItem = "/dev/ttyUSB0"
-                    run.Type(run.Main.TextBox1, "01")
-                    run.Type(run.Main.TextBox_Delay1, "50")
-                    run.Main.Button_Send1.PerformClick()
-                    run.Wait(200)
+                    StartTimedSend(run)
                     run.Main.Button_UnReg.PerformClick()
                     Assert.True(run.Main.IsDisposed)
                     Assert.Null(Run.Saved)
@@ -243,11 +248,7 @@ Public Class SerialTests
         Using device = Run.Device(1)
             Run.Program(
                 Sub(run)
-                    run.Main.ComboBox_Port1.SelectedItem = "/dev/ttyUSB0"
-                    run.Type(run.Main.TextBox1, "01")
-                    run.Type(run.Main.TextBox_Delay1, "50")
-                    run.Main.Button_Send1.PerformClick()
-                    run.Wait(200)
+                    StartTimedSend(run)
                     run.Main.Close()
                     Assert.True(run.Main.Label_Stop.Visible)
                     Assert.NotEqual("", Run.Received(device))
