@@ -9,7 +9,7 @@ for n in 1 2 3 4; do
     fi
 done
 for _ in $(seq 50); do
-    ls /dev/jk-device1 /dev/jk-device2 /dev/jk-device3 /dev/jk-device4 >/dev/null 2>&1 && exit 0
+    [ -e /dev/jk-device1 ] && [ -e /dev/jk-device2 ] && [ -e /dev/jk-device3 ] && [ -e /dev/jk-device4 ] && exit 0
     sleep 0.1
 done
 echo "serial.sh: the socat pairs did not come up" >&2
