@@ -5,14 +5,13 @@ Imports System.IO.Ports
 Imports System.Reflection
 
 Partial Public Class Form1
+    Private Shared ReadOnly CharsReceived As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
+    Private Shared ReadOnly RaiseDataReceived As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
     Private WithEvents DataReceivedTimer As New Timer With {.Interval = 20, .Enabled = True}
 
     Private Sub DataReceivedTimer_Tick(sender As Object, e As EventArgs) Handles DataReceivedTimer.Tick
         For Each port In {SerialPort1, SerialPort2, SerialPort3, SerialPort4}
-            If port.IsOpen AndAlso port.BytesToRead > 0 Then
-                Dim received = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
-                GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {received.GetType()}, Nothing).Invoke(port, {received})
-            End If
+            If port.IsOpen AndAlso port.BytesToRead > 0 Then RaiseDataReceived.Invoke(port, {CharsReceived})
         Next
     End Sub
 
