@@ -234,6 +234,7 @@ Public Class SerialTests
                     StartTimedSend(run)
                     run.Main.Button_UnReg.PerformClick()
                     Assert.True(run.Main.IsDisposed)
+                    Assert.StartsWith("检测本机第一次运行本软件", run.Messages.Single())
                     Assert.Null(Run.Saved)
                     Assert.NotEqual("", Run.Received(device))
                 End Sub, firstRun:=True)
