@@ -70,9 +70,11 @@ Public Class SerialTests
                 Assert.Equal(7, run.Main.SerialPort2.DataBits)
                 Assert.Equal(IO.Ports.Parity.Even, run.Main.SerialPort2.Parity)
                 Assert.Equal(IO.Ports.StopBits.Two, run.Main.SerialPort2.StopBits)
+                Assert.True(run.Main.SerialPort2.IsOpen)
             End Sub
         Run.Program(
             Sub(run)
+                run.Main.ComboBox_Port2.SelectedItem = "/dev/ttyUSB1"
                 run.Main.ComboBox_BaudRate2.SelectedItem = "115200"
                 run.Main.ComboBox_DataBits2.SelectedItem = "7"
                 run.Main.ComboBox_Parity2.SelectedItem = "Even"
