@@ -160,12 +160,14 @@ L1:
     End Sub
     Private Sub TextBox_DEC_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_DEC.TextChanged
         If TextBox_DEC.Focus = True Then
+            Dim typed As String = TextBox_DEC.Text
             TextBox_HEX.Enabled = False
             TextBox_OCT.Enabled = False
             TextBox_BIN.Enabled = False
             On Error GoTo L1
             TextBox_HEX.Text = UCase(ConvertString(TextBox_DEC.Text, 10, 16))
             TextBox_DEC.Text = ConvertString(TextBox_DEC.Text, 10, 10)
+            If TextBox_DEC.Text <> typed Then TextBox_DEC.SelectionStart = TextBox_DEC.Text.Length
             TextBox_OCT.Text = ConvertString(TextBox_DEC.Text, 10, 8)
             TextBox_BIN.Text = ConvertString(TextBox_DEC.Text, 10, 2)
             TextBox_HEX.Enabled = True
@@ -183,6 +185,7 @@ L1:
     End Sub
     Private Sub TextBox_OCT_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_OCT.TextChanged
         If TextBox_OCT.Focus = True Then
+            Dim typed As String = TextBox_OCT.Text
             TextBox_HEX.Enabled = False
             TextBox_DEC.Enabled = False
             TextBox_BIN.Enabled = False
@@ -190,6 +193,7 @@ L1:
             TextBox_HEX.Text = UCase(ConvertString(TextBox_OCT.Text, 8, 16))
             TextBox_DEC.Text = ConvertString(TextBox_OCT.Text, 8, 10)
             TextBox_OCT.Text = ConvertString(TextBox_OCT.Text, 8, 8)
+            If TextBox_OCT.Text <> typed Then TextBox_OCT.SelectionStart = TextBox_OCT.Text.Length
             TextBox_BIN.Text = ConvertString(TextBox_OCT.Text, 8, 2)
             TextBox_HEX.Enabled = True
             TextBox_DEC.Enabled = True
@@ -206,6 +210,7 @@ L1:
     End Sub
     Private Sub TextBox_BIN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_BIN.TextChanged
         If TextBox_BIN.Focus = True Then
+            Dim typed As String = TextBox_BIN.Text
             TextBox_HEX.Enabled = False
             TextBox_DEC.Enabled = False
             TextBox_OCT.Enabled = False
@@ -214,6 +219,7 @@ L1:
             TextBox_DEC.Text = ConvertString(TextBox_BIN.Text, 2, 10)
             TextBox_OCT.Text = ConvertString(TextBox_BIN.Text, 2, 8)
             TextBox_BIN.Text = ConvertString(TextBox_BIN.Text, 2, 2)
+            If TextBox_BIN.Text <> typed Then TextBox_BIN.SelectionStart = TextBox_BIN.Text.Length
             TextBox_HEX.Enabled = True
             TextBox_DEC.Enabled = True
             TextBox_OCT.Enabled = True

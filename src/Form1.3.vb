@@ -539,8 +539,11 @@ err:
     Private Sub TextBox_Delay1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Delay1.TextChanged
         ' Rewriting the text through Val keeps only the leading number. For example, "12abc"
         ' becomes "12" and an empty box becomes "0". The rewrite fires this handler once more,
-        ' which then sees the same text.
+        ' which then sees the same text. A rewrite that changes the text moves the caret to the
+        ' start, so it is put back at the end for continued typing.
+        Dim typed As String = TextBox_Delay1.Text
         TextBox_Delay1.Text = Val(TextBox_Delay1.Text)
+        If TextBox_Delay1.Text <> typed Then TextBox_Delay1.SelectionStart = TextBox_Delay1.Text.Length
         subkey.SetValue("Delay1", TextBox_Delay1.Text)
         ' The box holds milliseconds and Delays_1 holds seconds. For example, 250 gives 0.25.
         Delays_1 = Val(TextBox_Delay1.Text) / 1000
@@ -555,7 +558,9 @@ err:
     End Sub
 
     Private Sub TextBox_Delay2_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Delay2.TextChanged
+        Dim typed As String = TextBox_Delay2.Text
         TextBox_Delay2.Text = Val(TextBox_Delay2.Text)
+        If TextBox_Delay2.Text <> typed Then TextBox_Delay2.SelectionStart = TextBox_Delay2.Text.Length
         subkey.SetValue("Delay2", TextBox_Delay2.Text)
         Delays_2 = Val(TextBox_Delay2.Text) / 1000
         If Delays_2 = 0 Then
@@ -568,7 +573,9 @@ err:
     End Sub
 
     Private Sub TextBox_Delay3_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Delay3.TextChanged
+        Dim typed As String = TextBox_Delay3.Text
         TextBox_Delay3.Text = Val(TextBox_Delay3.Text)
+        If TextBox_Delay3.Text <> typed Then TextBox_Delay3.SelectionStart = TextBox_Delay3.Text.Length
         subkey.SetValue("Delay3", TextBox_Delay3.Text)
         Delays_3 = Val(TextBox_Delay3.Text) / 1000
         If Delays_3 = 0 Then
@@ -581,7 +588,9 @@ err:
     End Sub
 
     Private Sub TextBox_Delay4_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Delay4.TextChanged
+        Dim typed As String = TextBox_Delay4.Text
         TextBox_Delay4.Text = Val(TextBox_Delay4.Text)
+        If TextBox_Delay4.Text <> typed Then TextBox_Delay4.SelectionStart = TextBox_Delay4.Text.Length
         subkey.SetValue("Delay4", TextBox_Delay4.Text)
         Delays_4 = Val(TextBox_Delay4.Text) / 1000
         If Delays_4 = 0 Then

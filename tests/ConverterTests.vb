@@ -5,6 +5,9 @@ Public Class ConverterTests
     Public Sub J11_HexTypedFillsTheOtherThreeBases()
         Run.Program(
             Sub(run)
+                run.Keys(run.Main.TextBox_DEC, "012")
+                Assert.Equal("12", run.Main.TextBox_DEC.Text)
+                Assert.Equal("C", run.Main.TextBox_HEX.Text)
                 run.Type(run.Main.TextBox_HEX, "ff")
                 Assert.Equal("FF", run.Main.TextBox_HEX.Text)
                 Assert.Equal("255", run.Main.TextBox_DEC.Text)

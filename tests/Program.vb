@@ -96,6 +96,17 @@ Public NotInheritable Class Run
         box.Text = text
     End Sub
 
+    ''' <summary>Clicks after the text of a box and presses these keys one by one at the caret;
+    ''' vbBack deletes the character before it.</summary>
+    Public Sub Keys(box As TextBox, keys As String)
+        Type(box, box.Text)
+        box.Select(box.TextLength, 0)
+        For Each key In keys
+            If key = vbBack Then box.Select(box.SelectionStart - 1, 1)
+            box.SelectedText = If(key = vbBack, "", key)
+        Next
+    End Sub
+
     Private Sub Answer() Handles Answerer.Tick
         For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             Messages.Add(CStr(Field(box, "msgbox_text")))

@@ -139,7 +139,8 @@ Public Class SerialTests
                 Sub(run)
                     run.Main.ComboBox_Port1.SelectedItem = "/dev/ttyUSB0"
                     run.Type(run.Main.TextBox1, "01 03 00 00 00 01")
-                    run.Type(run.Main.TextBox_Delay1, "100")
+                    run.Keys(run.Main.TextBox_Delay1, vbBack & "100")
+                    Assert.Equal("100", run.Main.TextBox_Delay1.Text)
                     Assert.Equal("定时发送", run.Main.Button_Send1.Text)
                     run.Main.Button_Send1.PerformClick()
                     Assert.Equal("停止发送", run.Main.Button_Send1.Text)
