@@ -43,9 +43,10 @@ Partial Public Class Form1
     Dim key As Microsoft.Win32.RegistryKey
     Dim subkey As Microsoft.Win32.RegistryKey
     ''' <summary>
-    ''' Imported from kernel32. It gives the milliseconds elapsed since Windows started.
+    ''' Imported from kernel32. It gives the milliseconds elapsed since Windows started, as a
+    ''' 32-bit DWORD.
     ''' </summary>
-    Public Declare Function [GetTickCount] Lib "kernel32" () As Long
+    Public Declare Function [GetTickCount] Lib "kernel32" () As UInteger
     ''' <summary>
     ''' A Thread object can be started only once, and a second Start throws ThreadStateException, so
     ''' repeat sending needs a new Thread each time. These are built by field initializers, which
