@@ -62,7 +62,7 @@ Public Class UPDATA
             Me.Text = "正在从君控服务器查询最新版本信息……"
             My.Computer.Network.DownloadFile(ftpName & "君控串口助手最新版本.txt", DesktopPath & "君控串口助手最新版本.txt", ftpUser, ftpPassword, True, 100, True)
             Dim sr As New System.IO.StreamReader(DesktopPath & "君控串口助手最新版本.txt", System.Text.Encoding.Default)
-            TextBox1.Text = sr.ReadLine() '读取第一行，即获取新版本号
+            TextBox1.Text = sr.ReadLine() & vbCrLf '读取第一行，即获取新版本号
             NewVer = Val(TextBox1.Text)
             While sr.Peek() > 0
                 TextBox1.Text = TextBox1.Text & sr.ReadLine() & vbCrLf
@@ -106,21 +106,29 @@ Public Class UPDATA
         Dim response As System.Net.FtpWebResponse = request.GetResponse
         Dim responseStream As System.IO.Stream = response.GetResponseStream()
         Dim reader As New System.IO.StreamReader(responseStream)
-        If reader.ReadToEnd().Contains(FileName) Then
+        Dim list As String = reader.ReadToEnd()
+        response.Close()
+        If list.Contains(FileName) Then
             Return True
         Else
             Return False
         End If
     End Function
     Private Sub Button_DownNew_Click(sender As Object, e As EventArgs) Handles Button_DownNew.Click
-        If FtpFileExists(ftpName, "君控串口助手" & NewVer & ".exe", ftpUser, ftpPassword) Then
-            Me.Text = "正在从君控服务器下载：" & "君控串口助手" & NewVer & ".exe"
-            My.Computer.Network.DownloadFile(ftpName & "君控串口助手" & NewVer & ".exe", DesktopPath & "君控串口助手" & NewVer & ".exe", ftpUser, ftpPassword, True, 100, True)
-            MsgBox("文件已下载至桌面：" & vbCrLf & DesktopPath & "君控串口助手" & NewVer & ".exe")
-        End If
+        Try
+            If FtpFileExists(ftpName, "君控串口助手" & NewVer & ".exe", ftpUser, ftpPassword) Then
+                Me.Text = "正在从君控服务器下载：" & "君控串口助手" & NewVer & ".exe"
+                My.Computer.Network.DownloadFile(ftpName & "君控串口助手" & NewVer & ".exe", DesktopPath & "君控串口助手" & NewVer & ".exe", ftpUser, ftpPassword, True, 100, True)
+                MsgBox("文件已下载至桌面：" & vbCrLf & DesktopPath & "君控串口助手" & NewVer & ".exe")
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
     '上传新版本文件与当前新版本号
     Private Sub Button_UpNewFile_Click(sender As Object, e As EventArgs) Handles Button_UpNewFile.Click
+        '新版本号取自待上传txt的第一行
+        If My.Computer.FileSystem.FileExists("D:\DWG\Visual Studio 2010\Projects\君控串口助手\君控串口助手\bin\Debug\君控串口助手最新版本.txt") Then NewVer = Val(System.IO.File.ReadLines("D:\DWG\Visual Studio 2010\Projects\君控串口助手\君控串口助手\bin\Debug\君控串口助手最新版本.txt").FirstOrDefault())
         If My.Computer.FileSystem.FileExists("D:\DWG\Visual Studio 2010\Projects\君控串口助手\君控串口助手\bin\Debug\君控串口助手" & NewVer & ".exe") Then
             Me.Text = "正在上传：君控串口助手" & NewVer & ".exe……"
             My.Computer.Network.UploadFile("D:\DWG\Visual Studio 2010\Projects\君控串口助手\君控串口助手\bin\Debug\君控串口助手" & NewVer & ".exe", ftpName & "君控串口助手" & NewVer & ".exe", ftpUser, ftpPassword)
@@ -133,7 +141,7 @@ Public Class UPDATA
 
             My.Computer.Network.DownloadFile(ftpName & "君控串口助手最新版本.txt", DesktopPath & "君控串口助手最新版本.txt", ftpUser, ftpPassword, True, 100, True)
             Dim sr As New System.IO.StreamReader(DesktopPath & "君控串口助手最新版本.txt", System.Text.Encoding.Default)
-            TextBox1.Text = sr.ReadLine() '读取第一行，即获取新版本号
+            TextBox1.Text = sr.ReadLine() & vbCrLf '读取第一行，即获取新版本号
             NewVer = Val(TextBox1.Text)
             While sr.Peek() > 0
                 TextBox1.Text = TextBox1.Text & sr.ReadLine() & vbCrLf

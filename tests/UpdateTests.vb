@@ -64,9 +64,19 @@ Public Class UpdateTests
         Run.Program(
             Sub(run)
                 File.Delete(Desktop & "君控串口助手20190601.exe")
-                CheckForUpdates(run).Button_DownNew.PerformClick()
+                Dim update = CheckForUpdates(run)
+                update.Button_DownNew.PerformClick()
                 Assert.Equal(File.ReadAllText(Served & "君控串口助手20190601.exe"), File.ReadAllText(Desktop & "君控串口助手20190601.exe"))
                 Assert.EndsWith("君控串口助手20190601.exe", run.Messages.Last())
+                ' The update server gone before the next click: its message, and the program goes on.
+                Try
+                    Process.Start("bash", "-c 'pkill -f pyftpdlib; while (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; do sleep 0.1; done'").WaitForExit()
+                    update.Button_DownNew.PerformClick()
+                    Assert.Equal(3, run.Messages.Count)
+                    Assert.DoesNotContain("文件已下载至桌面", run.Messages.Last())
+                Finally
+                    Process.Start("bash", Path.Combine(AppContext.BaseDirectory, "../../../../stubs/ftp.sh")).WaitForExit()
+                End Try
             End Sub, firstRun:=True)
     End Sub
 
@@ -85,8 +95,8 @@ Public Class UpdateTests
     <Fact>
     Public Sub J16_MaintainerUploadsTheExeAndTheVersionFile()
         Const build As String = "D:\DWG\Visual Studio 2010\Projects\君控串口助手\君控串口助手\bin\Debug\"
-        Dim shipped = {File.ReadAllBytes(VersionFile), File.ReadAllBytes(Served & "君控串口助手20190601.exe")}
-        Maintain(build & "君控串口助手20190601.exe", "new build")
+        Dim shipped = File.ReadAllBytes(VersionFile)
+        Maintain(build & "君控串口助手20190701.exe", "new build")
         Maintain(build & "君控串口助手最新版本.txt", "20190701" & vbLf & "notes" & vbLf)
         Try
             Run.Program(
@@ -94,16 +104,16 @@ Public Class UpdateTests
                     Dim update = CheckForUpdates(run)
                     Assert.True(update.Button_UpNewFile.Visible)
                     update.Button_UpNewFile.PerformClick()
-                    Assert.Equal("new build", File.ReadAllText(Served & "君控串口助手20190601.exe"))
+                    Assert.Equal("new build", File.ReadAllText(Served & "君控串口助手20190701.exe"))
                     Assert.Equal("20190701" & vbLf & "notes" & vbLf, File.ReadAllText(VersionFile))
                     Assert.StartsWith("20190701", update.TextBox1.Text)
                 End Sub, firstRun:=True)
         Finally
-            File.Delete(build & "君控串口助手20190601.exe")
+            File.Delete(build & "君控串口助手20190701.exe")
             File.Delete(build & "君控串口助手最新版本.txt")
             Directory.Delete("D:", True)
-            File.WriteAllBytes(VersionFile, shipped(0))
-            File.WriteAllBytes(Served & "君控串口助手20190601.exe", shipped(1))
+            File.WriteAllBytes(VersionFile, shipped)
+            File.Delete(Served & "君控串口助手20190701.exe")
         End Try
     End Sub
 End Class
