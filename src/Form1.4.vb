@@ -135,11 +135,15 @@ Partial Public Class Form1
                 ' "0A " and 255 gives "FF ".
                 text = text + String.Format("{0:X2} ", b)
             Next
-            ' The running count lives only in the label text. Val reads an empty label as 0.
-            Label_Rc1.Text = (Val(Label_Rc1.Text) + 长度1).ToString
-            ' The buffer is only appended to. It is emptied only by the clear button.
-            ReceiveData1 = ReceiveData1 + text
-            Check_HEX_Rc1()
+            ' DataReceived runs on a thread of the port's, so the count, the buffer and the display
+            ' change on the window's thread, in the order the bytes came.
+            BeginInvoke(New MethodInvoker(Sub()
+                                              ' The running count lives only in the label text. Val reads an empty label as 0.
+                                              Label_Rc1.Text = (Val(Label_Rc1.Text) + 长度1).ToString
+                                              ' The buffer is only appended to. It is emptied only by the clear button.
+                                              ReceiveData1 = ReceiveData1 + text
+                                              Check_HEX_Rc1()
+                                          End Sub))
         End If
     End Sub
 
@@ -156,9 +160,11 @@ Partial Public Class Form1
             For Each b In Temp_data2
                 text = text + String.Format("{0:X2} ", b)
             Next
-            Label_Rc2.Text = (Val(Label_Rc2.Text) + 长度2).ToString
-            ReceiveData2 = ReceiveData2 + text
-            Check_HEX_Rc2()
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Label_Rc2.Text = (Val(Label_Rc2.Text) + 长度2).ToString
+                                              ReceiveData2 = ReceiveData2 + text
+                                              Check_HEX_Rc2()
+                                          End Sub))
         End If
     End Sub
 
@@ -175,9 +181,11 @@ Partial Public Class Form1
             For Each b In Temp_data3
                 text = text + String.Format("{0:X2} ", b)
             Next
-            Label_Rc3.Text = (Val(Label_Rc3.Text) + 长度3).ToString
-            ReceiveData3 = ReceiveData3 + text
-            Check_HEX_Rc3()
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Label_Rc3.Text = (Val(Label_Rc3.Text) + 长度3).ToString
+                                              ReceiveData3 = ReceiveData3 + text
+                                              Check_HEX_Rc3()
+                                          End Sub))
         End If
     End Sub
 
@@ -194,9 +202,11 @@ Partial Public Class Form1
             For Each b In Temp_data4
                 text = text + String.Format("{0:X2} ", b)
             Next
-            Label_Rc4.Text = (Val(Label_Rc4.Text) + 长度4).ToString
-            ReceiveData4 = ReceiveData4 + text
-            Check_HEX_Rc4()
+            BeginInvoke(New MethodInvoker(Sub()
+                                              Label_Rc4.Text = (Val(Label_Rc4.Text) + 长度4).ToString
+                                              ReceiveData4 = ReceiveData4 + text
+                                              Check_HEX_Rc4()
+                                          End Sub))
         End If
     End Sub
 

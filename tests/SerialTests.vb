@@ -196,6 +196,19 @@ Public Class SerialTests
                     Assert.Equal("Hi!", run.Main.TextBox_Rc3.Text)
                     run.Main.CheckBox_HEX_Rc3.Checked = True
                     Assert.Equal("48 69 21 ", run.Main.TextBox_Rc3.Text)
+                    ' On Windows DataReceived comes on a thread of the port's: the window still shows it on its own.
+                    Dim offTheWindowsThread As Boolean
+                    AddHandler run.Main.TextBox_Rc3.TextChanged, Sub() offTheWindowsThread = offTheWindowsThread Or run.Main.TextBox_Rc3.InvokeRequired
+                    device.Write("?")
+                    Threading.Thread.Sleep(100)
+                    Dim portThread As New Threading.Thread(Sub() Run.RaiseDataReceived(run.Main.SerialPort3))
+                    portThread.Start()
+                    portThread.Join(1000)
+                    Assert.Equal(0, run.Main.SerialPort3.BytesToRead)
+                    run.Wait(200)
+                    Assert.False(offTheWindowsThread)
+                    Assert.Equal("48 69 21 3F ", run.Main.TextBox_Rc3.Text)
+                    Assert.Equal("4", run.Main.Label_Rc3.Text)
                 End Sub, firstRun:=True)
         End Using
     End Sub
