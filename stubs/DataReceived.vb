@@ -5,8 +5,8 @@ Imports System.IO.Ports
 Imports System.Reflection
 
 Partial Public Class Form1
-    Private Shared ReadOnly CharsReceived As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
-    Private Shared ReadOnly RaiseDataReceived As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
+    Friend Shared ReadOnly CharsReceived As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
+    Friend Shared ReadOnly RaiseDataReceived As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
     Private WithEvents DataReceivedTimer As New Timer With {.Interval = 20, .Enabled = True}
 
     Private Sub DataReceivedTimer_Tick(sender As Object, e As EventArgs) Handles DataReceivedTimer.Tick

@@ -79,12 +79,6 @@ Public NotInheritable Class Run
         Return BitConverter.ToString(bytes)
     End Function
 
-    ''' <summary>Raises DataReceived on a port, on the calling thread.</summary>
-    Public Shared Sub RaiseDataReceived(port As SerialPort)
-        Dim chars = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {SerialData.Chars}, Nothing)
-        GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing).Invoke(port, {chars})
-    End Sub
-
     ''' <summary>Lets the program handle what waits for it for this many milliseconds.</summary>
     Public Sub Wait(milliseconds As Integer)
         Dim until = Date.Now.AddMilliseconds(milliseconds)

@@ -201,7 +201,7 @@ Public Class SerialTests
                     AddHandler run.Main.TextBox_Rc3.TextChanged, Sub() offTheWindowsThread = offTheWindowsThread Or run.Main.TextBox_Rc3.InvokeRequired
                     device.Write("?")
                     Threading.Thread.Sleep(100)
-                    Dim portThread As New Threading.Thread(Sub() Run.RaiseDataReceived(run.Main.SerialPort3))
+                    Dim portThread As New Threading.Thread(Sub() Form1.RaiseDataReceived.Invoke(run.Main.SerialPort3, {Form1.CharsReceived}))
                     portThread.Start()
                     portThread.Join(1000)
                     Assert.Equal(0, run.Main.SerialPort3.BytesToRead)
