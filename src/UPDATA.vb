@@ -11,7 +11,7 @@ Public Class UPDATA
     Dim key As RegistryKey
     Dim subkey As RegistryKey
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
+    Private Sub UPDATA_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.FormClosing
         Form1.Show()
     End Sub
 
@@ -98,8 +98,7 @@ Public Class UPDATA
     End Sub
     Private Function FtpFileExists(ByVal FtpPath As String, ByVal FileName As String, ByVal UserName As String, ByVal PassWord As String) '查找该文件夹下是否存在某文件
         '定义ftp协议
-        Dim url As String = FtpPath
-        Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(url)
+        Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(FtpPath)
         request.Credentials = New System.Net.NetworkCredential(UserName, PassWord)
         request.Method = Net.WebRequestMethods.Ftp.ListDirectoryDetails
 
