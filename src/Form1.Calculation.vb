@@ -5,13 +5,6 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Windows 窗体设计器生成的代码"
-
-#End Region
-
-#Region "全局变量"
-#End Region
-
 #Region "接收显示"
     '接收数据显示
     Public Sub RecieveRefreshMethod1(ByVal str As String)
@@ -106,7 +99,7 @@ L1:
             Next
             HEX_to_DEC = tmp
         Else
-            HEX_to_DEC = "0"
+            HEX_to_DEC = 0
         End If
     End Function
     Private Sub Delay(ByVal T As Double) '延时

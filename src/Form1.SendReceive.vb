@@ -3,14 +3,9 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    '============Serial1
-    '============Serial2
-    '============Serial3
-    '============Serial4
-
     Public Delegate Sub RecieveRefreshMethodDelegate(ByVal text As String)
 
-    '========CheckBox_HEX_Fx
+    '========CheckBox_HEX_Fx4
     '=========================================================
     Private Sub CheckBox_HEX_Fx4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_HEX_Fx4.CheckedChanged
         ' RegistryKey.SetValue stores a Boolean as the string "True" or "False".

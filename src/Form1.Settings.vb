@@ -20,9 +20,6 @@ Partial Public Class Form1
         subkey.SetValue("NowVer", NowVer)
 
         CheckForIllegalCrossThreadCalls = False '允许从不同线程访问UI控件
-        CheckForIllegalCrossThreadCalls = False '允许从不同线程访问UI控件
-        CheckForIllegalCrossThreadCalls = False '允许从不同线程访问UI控件
-        CheckForIllegalCrossThreadCalls = False '允许从不同线程访问UI控件
 
         ' Setting SelectedIndex fires this combo's SelectedIndexChanged handler, which applies the
         ' setting to SerialPort1 and writes the same index back. So every setting is applied

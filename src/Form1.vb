@@ -46,17 +46,17 @@ Partial Public Class Form1
     ''' Imported from kernel32. It gives the milliseconds elapsed since Windows started, as a
     ''' 32-bit DWORD.
     ''' </summary>
-    Public Declare Function [GetTickCount] Lib "kernel32" () As UInteger
+    Public Declare Function GetTickCount Lib "kernel32" () As UInteger
     ''' <summary>
     ''' A Thread object can be started only once, and a second Start throws ThreadStateException, so
     ''' repeat sending needs a new Thread each time. These are built by field initializers, which
     ''' run before InitializeComponent, so no control exists yet when they are created, and they do
     ''' not start here.
     ''' </summary>
-    Private THD1 As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Send1))
-    Private THD2 As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Send2))
-    Private THD3 As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Send3))
-    Private THD4 As System.Threading.Thread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf Send4))
+    Private THD1 As System.Threading.Thread = New System.Threading.Thread(AddressOf Send1)
+    Private THD2 As System.Threading.Thread = New System.Threading.Thread(AddressOf Send2)
+    Private THD3 As System.Threading.Thread = New System.Threading.Thread(AddressOf Send3)
+    Private THD4 As System.Threading.Thread = New System.Threading.Thread(AddressOf Send4)
     Private NowVer As Integer
     Private COM_S As Short
     Private Port1_n As Short
@@ -87,8 +87,8 @@ Partial Public Class Form1
     ''' Each port gets its own refresh delegate, created once with the form and reused, so no new
     ''' delegate is built per receive.
     ''' </summary>
-    Private RecieveRefresh1 As RecieveRefreshMethodDelegate = New RecieveRefreshMethodDelegate(AddressOf RecieveRefreshMethod1)
-    Private RecieveRefresh2 As RecieveRefreshMethodDelegate = New RecieveRefreshMethodDelegate(AddressOf RecieveRefreshMethod2)
-    Private RecieveRefresh3 As RecieveRefreshMethodDelegate = New RecieveRefreshMethodDelegate(AddressOf RecieveRefreshMethod3)
-    Private RecieveRefresh4 As RecieveRefreshMethodDelegate = New RecieveRefreshMethodDelegate(AddressOf RecieveRefreshMethod4)
+    Private RecieveRefresh1 As RecieveRefreshMethodDelegate = AddressOf RecieveRefreshMethod1
+    Private RecieveRefresh2 As RecieveRefreshMethodDelegate = AddressOf RecieveRefreshMethod2
+    Private RecieveRefresh3 As RecieveRefreshMethodDelegate = AddressOf RecieveRefreshMethod3
+    Private RecieveRefresh4 As RecieveRefreshMethodDelegate = AddressOf RecieveRefreshMethod4
 End Class
