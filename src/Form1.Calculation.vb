@@ -373,7 +373,7 @@ L1:
     End Sub
 
     Private Sub Form1_FormClosing(sender As System.Object, e As System.EventArgs) Handles Me.FormClosing   '保存信息至注册表
-        ' Runs only when threading is enabled. Each live receive thread is aborted and given half
+        ' Runs only when threading is enabled. Each live send thread is aborted and given half
         ' a second, so closing can take up to two seconds. Delay keeps pumping messages so
         ' Label_Stop gets drawn.
         If CheckBox_Threading.Checked And THD1.IsAlive Then '退出前停止线程1

@@ -369,9 +369,8 @@ Again1:
                 ' nothing.
                 str = str.Replace(" ", "")
                 str = str.Replace(vbCrLf, "")
-                ' Spaces and line breaks are removed before this check, so "0 1A" passes as "01A"?
-                ' No: it becomes "01A", three characters, and is rejected here before anything is
-                ' written.
+                ' Spaces and line breaks are removed before this check, so "0 1A" becomes "01A",
+                ' three characters, and is rejected here before anything is written.
                 If str.Length Mod 2 <> 0 Then
                     MsgBox("请输入正确的十六进制数，用空格和回车隔开。")
                     Return
